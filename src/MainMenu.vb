@@ -34,7 +34,7 @@ Public Class MainMenu
             For Each listviewitem In ListView1.SelectedItems
                 SelectedScene = listviewitem.Text
             Next
-            Dim datadir As String = HSSAppPath & "Scenes\" & SelectedScene & "\"
+            Dim datadir As String = HSSAppPath & "Scenes/" & SelectedScene & "/"
             ' Load description file and display preview image
             Dim filename As String = datadir & "description.txt"
             Dim imagename As String = datadir & "sceneimage.jpg"
@@ -68,9 +68,9 @@ Public Class MainMenu
     End Sub
 
     Private Sub MainMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Every later path join assumes HSSAppPath ends with a backslash, for example "Scenes\" on
-        ' the preview path.
-        HSSAppPath = Application.StartupPath & "\"
+        ' Every later path join assumes HSSAppPath ends with a separator, for example "Scenes/" on
+        ' the preview path. A forward slash works on Windows and in New Bitmap under Mono.
+        HSSAppPath = Application.StartupPath & "/"
         ' Options must load before the ambience check below so the box holds the saved setting.
         loadoptions()
         Populate_Scene_List()

@@ -77,8 +77,8 @@ Public Class Scene
             CurrentSelection = LVI.Text
         Next
 
-        ' Paths are joined by plain concatenation, so HSSAppPath has to end with a backslash.
-        Dim SceneDir As String = HSSAppPath & "Scenes\" & CurrentSelection & "\"
+        ' Paths are joined by plain concatenation, so HSSAppPath has to end with a separator.
+        Dim SceneDir As String = HSSAppPath & "Scenes/" & CurrentSelection & "/"
         Dim SoundsDir As String = HSSAppPath & "Sounds\"
         Dim scfgfile As String = SceneDir & "scene.cfg"
         Dim soundfile As String = SoundsDir & "arrow.wav"
