@@ -174,6 +174,7 @@ Public Class JobTests
         Dim firstRange As String = mScene.lbl_range.Text
         CallPrivate(result, "PictureBox4_Click", result.PictureBox4, EventArgs.Empty)
         Assert.True(mScene.Visible)
+        Assert.Same(mScene.s_sceneimage, mScene.PictureBox1.Image)
         Assert.Equal(firstRange, mScene.lbl_range.Text)
         Assert.True(result.IsDisposed)
 
