@@ -101,7 +101,10 @@ Public Class JobTests
         Cursor.Position = New Point(scene.Location.X + 300, scene.Location.Y + 250)
         CallPrivate(scene, "DrawSight")
         Assert.Equal(New Point(300 - 128, 250 - 128), scene.PictureBox2.Location)
-        Assert.NotNull(scene.PictureBox2.BackgroundImage)
+        Dim under As Color = scene.s_sceneimage.GetPixel(300 - scene.PictureBox1.Left - 2, 250 - scene.PictureBox1.Top - 2)
+        Dim shown As New Bitmap(scene.PictureBox2.Width, scene.PictureBox2.Height)
+        scene.PictureBox2.DrawToBitmap(shown, New Rectangle(Point.Empty, shown.Size))
+        Assert.Equal(under, shown.GetPixel(128, 128))
     End Sub
 
     <Fact>
