@@ -16,9 +16,8 @@ Module TestProgram
     End Sub
 
     ''' <summary>
-    ''' Without a sound card Mono's player spins its thread for good on a sound that it can load, and
-    ''' a missing file keeps a pool thread waiting on a file request. A location that no request
-    ''' serves fails at once, so the player's thread ends at once.
+    ''' Without a sound card Mono's player spins its thread for good on a sound that it can load. A
+    ''' location that no request serves fails to load at once, so the player's thread ends at once.
     ''' </summary>
     Sub Mute(ByVal player As System.Media.SoundPlayer)
         player.SoundLocation = "mute:"
