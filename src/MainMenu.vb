@@ -47,6 +47,7 @@ Public Class MainMenu
             gfx.DrawImage(bmp, 0, 0, image.Width, image.Height)
             gfx.Dispose()
             bmp.Dispose()
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = image
             Dim temp As String = Nothing
             Dim filetoread As Integer = FreeFile()

@@ -75,8 +75,9 @@ Public Class Result
         Dim rangemult As Single = (100 - mScene.Range) / 100
 
         'Scale the shot size to the scene image
-        Dim shot_width As Integer = bmp_shot_orig.Width * rangemult * (PictureBox1.Width / mScene.s_sceneimage.Width)
-        Dim shot_height As Integer = bmp_shot_orig.Height * rangemult * (PictureBox1.Height / mScene.s_sceneimage.Height)
+        Dim shot_width As Integer = bmp_shot_orig.Width * rangemult * (mScene.s_sceneimage.Width / PictureBox1.Width)
+        Dim shot_height As Integer = bmp_shot_orig.Height * rangemult * (mScene.s_sceneimage.Height / PictureBox1.Height)
+        bmp_shot_orig.Dispose()
 
         'These things are based on the screen size, and relative to their respective layers
         Dim i As Integer
@@ -355,6 +356,7 @@ Public Class Result
 
         'Draw
         g_flat.DrawImage(bmp_shot, shot_left, shot_top, shot_width, shot_height)
+        bmp_shot.Dispose()
 
         ' Released before bmp_flat is read by the zoom.
         g_flat.Dispose()
@@ -375,10 +377,12 @@ Public Class Result
         g_zoom.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
         g_zoom.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         g_zoom.DrawImage(bmp_flat, oldrect, newrect, GraphicsUnit.Pixel)
+        bmp_flat.Dispose()
 
         g_zoom.Dispose()
 
         'Show the image
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = bmp_zoom
 
     End Sub
@@ -549,7 +553,7 @@ Public Class Result
                 Dim rantest As Single = Randbase.Next(1, 10) / 7
                 horror = horror - rantest
                 rantest = Randbase.Next(1, 10) / 7
-                salv = rantest
+                salv = salv - rantest
                 lbl_comment.Text = "Your animal is wounded..."
             End If
         End If
@@ -562,8 +566,8 @@ Public Class Result
         End If
 
         'Readable Variables
-        Dim bp As Single = Val(Replace(lbl_blood_pressure.Text, "%", ""))
-        Dim oxy As Single = Val(Replace(lbl_oxygen.Text, "%", ""))
+        Dim bp As Single = CSng(Replace(lbl_blood_pressure.Text, "%", ""))
+        Dim oxy As Single = CSng(Replace(lbl_oxygen.Text, "%", ""))
 
         'Add some base noise for realism in body functions
         Dim shock_noise As Single = Randbase.Next(0, 5) / 2 - 0.5

@@ -141,6 +141,7 @@ Public Class Scene
         ' Every image is stretched to the picture box size, which keeps all layers pixel-aligned
         ' with the scene.
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
         ' The box shows s_sceneimage itself. MakeShot draws the arrow on a copy, so this bitmap
         ' stays unmarked.
         PictureBox1.Image = s_sceneimage
@@ -149,76 +150,91 @@ Public Class Scene
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_base)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_heart.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_heart)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_near_bones.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_near_bones)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_far_bones.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_far_bones)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_far_lung.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_far_lung)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_near_lung.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_near_lung)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_far_shoulder.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_far_shoulder)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_near_shoulder.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_near_shoulder)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_vertebrae.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_vertebrae)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_spine.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_spine)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_brain.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_brain)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_head_bones.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_head_bones)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_diaphragm.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_diaphragm)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_liver.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_liver)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_paunch.png"
         bmi = New Bitmap(s)
         g = Graphics.FromImage(s_paunch)
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
+        g.Dispose() : bmi.Dispose()
 
         s = SceneDir & "layer_arteries.png"
         bmi = New Bitmap(s)
@@ -226,6 +242,7 @@ Public Class Scene
         g.DrawImage(bmi, 0, 0, s_sceneimage.Width, s_sceneimage.Height)
 
         g.Dispose()
+        bmi.Dispose()
         ' Reset after the file loads, so the drift ramp in Timer1_Tick counts from when the scene
         ' is ready.
         SceneStartTime = Now
@@ -426,6 +443,7 @@ Public Class Scene
         destRectangle = New Rectangle(0, 0, 256, 256)
         g.DrawImage(PictureBox1.Image, destRectangle, sourceRectangle, GraphicsUnit.Pixel)
         g.Dispose()
+        If PictureBox2.BackgroundImage IsNot Nothing Then PictureBox2.BackgroundImage.Dispose()
         PictureBox2.BackgroundImage = i
         Dim c_x As Integer = 0
         Dim c_y As Integer = 0
@@ -496,6 +514,7 @@ Public Class Scene
         Dim ix As Integer = newpos.X - (iw / 2)
         Dim iy As Integer = newpos.Y - (ih / 2)
         gform.DrawImage(shotimage, ix, iy, iw, ih)
+        shotimage.Dispose()
         gform.Dispose()
 
         arrowsound.Play()

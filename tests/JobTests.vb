@@ -138,7 +138,7 @@ Public Class JobTests
         Dim menu As MainMenu = StartMenu()
         SelectScene(menu, "Buck Broadside")
         Dim result As Result = Shoot(ShootNow(menu), 330, 215)
-        Dim withLungs As Bitmap = result.PictureBox1.Image
+        Dim withLungs As New Bitmap(result.PictureBox1.Image)
         result.chk_lungs.Checked = False
         Dim without As Bitmap = result.PictureBox1.Image
         Dim differ As Integer = 0
