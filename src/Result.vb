@@ -469,91 +469,90 @@ Public Class Result
         End If
 
         'Primary damage variables
-        Dim horror As Single = 1 ' How much the animal will be horrored
-        Dim salv As Single = 1 ' How much time it will take to die
-        Dim shock As Single = 10 ' Surviving time based on hits
-        Dim bpminuspo2 As Single = 5
+        Dim bploss As Single = 1 ' How fast blood pressure falls
+        Dim oxyloss As Single = 1 ' How fast oxygen falls
+        Dim fleespeed As Single = 10 ' How far the animal runs each tick
+        Dim shock As Single = 5
 
         'Primary Variables
         Dim newbp As Single = 0
         Dim newoxy As Single = 0
-        Dim newbpchange As Single = 0
-        Dim newoxychange As Single = 0
+        Dim newfleedyards As Single = 0
 
         'Evaluate organs hit and determine shock
         If lbl_Heart_hit.Text = "Yes" Then
-            horror = horror + 10
-            salv = salv + 3
-            shock = shock - 4
-            bpminuspo2 = bpminuspo2 + 20
+            bploss = bploss + 10
+            oxyloss = oxyloss + 3
+            fleespeed = fleespeed - 4
+            shock = shock + 20
         End If
         If lbl_Vessels_hit.Text = "Yes" Then
-            horror = horror + 4
-            salv = salv + 2
-            shock = shock - 2
-            bpminuspo2 = bpminuspo2 + 5
+            bploss = bploss + 4
+            oxyloss = oxyloss + 2
+            fleespeed = fleespeed - 2
+            shock = shock + 5
         End If
 
         If lbl_brain_hit.Text = "Yes" Then
-            horror = horror + 20
-            salv = salv + 20
-            shock = shock - 10
-            bpminuspo2 = bpminuspo2 + 100
+            bploss = bploss + 20
+            oxyloss = oxyloss + 20
+            fleespeed = fleespeed - 10
+            shock = shock + 100
         End If
         If lbl_liver_hit.Text = "Yes" Then
-            horror = horror + 2
-            salv = salv + 2
-            shock = shock - 1
-            bpminuspo2 = bpminuspo2 + 5
+            bploss = bploss + 2
+            oxyloss = oxyloss + 2
+            fleespeed = fleespeed - 1
+            shock = shock + 5
         End If
         If lbl_nearlung_hit.Text = "Yes" Then
-            horror = horror + 4
-            salv = salv + 5
-            shock = shock - 2
-            bpminuspo2 = bpminuspo2 + 5
+            bploss = bploss + 4
+            oxyloss = oxyloss + 5
+            fleespeed = fleespeed - 2
+            shock = shock + 5
         End If
         If lbl_far_lung_hit.Text = "Yes" Then
-            horror = horror + 4
-            salv = salv + 5
-            shock = shock - 2
-            bpminuspo2 = bpminuspo2 + 5
+            bploss = bploss + 4
+            oxyloss = oxyloss + 5
+            fleespeed = fleespeed - 2
+            shock = shock + 5
         End If
         If lbl_diaphragm_hit.Text = "Yes" Then
-            horror = horror + 3
-            salv = salv + 5
-            shock = shock - 2
-            bpminuspo2 = bpminuspo2 + 10
+            bploss = bploss + 3
+            oxyloss = oxyloss + 5
+            fleespeed = fleespeed - 2
+            shock = shock + 10
         End If
         If lbl_paunch_hit.Text = "Yes" Then
-            horror = horror + 2
-            bpminuspo2 = bpminuspo2 + 10
+            bploss = bploss + 2
+            shock = shock + 10
         End If
         If lbl_spine_hit.Text = "Yes" Then
-            horror = horror + 3
-            salv = salv + 2
-            bpminuspo2 = bpminuspo2 + 50
-            shock = shock - 10
+            bploss = bploss + 3
+            oxyloss = oxyloss + 2
+            shock = shock + 50
+            fleespeed = fleespeed - 10
         End If
 
         'Catch at 0 for neg values
-        If horror < 0 Then horror = 0
-        If salv < 0 Then salv = 0
+        If bploss < 0 Then bploss = 0
+        If oxyloss < 0 Then oxyloss = 0
 
         'Catch at max (30) to prevent weird results with double big-hits
-        If horror > 30 Then horror = 30
-        If salv > 30 Then salv = 30
+        If bploss > 30 Then bploss = 30
+        If oxyloss > 30 Then oxyloss = 30
 
         'If they selected tougher animals, it takes more hits
-        horror = horror * (1 - mScene.AnimalToughness + 1)
-        salv = salv * (1 - mScene.AnimalToughness + 1)
+        bploss = bploss * (1 - mScene.AnimalToughness + 1)
+        oxyloss = oxyloss * (1 - mScene.AnimalToughness + 1)
 
         'An animal that has fled far with little damage is only wounded
         If FleedYards > 300 And lbl_animal_hit.Text = "Yes" Then
-            If horror < 5 And salv < 5 Then
+            If bploss < 5 And oxyloss < 5 Then
                 Dim rantest As Single = Randbase.Next(1, 10) / 7
-                horror = horror - rantest
+                bploss = bploss - rantest
                 rantest = Randbase.Next(1, 10) / 7
-                salv = salv - rantest
+                oxyloss = oxyloss - rantest
                 lbl_comment.Text = "Your animal is wounded..."
             End If
         End If
@@ -561,7 +560,7 @@ Public Class Result
         'After enough distance between hunter-animal, animal goes into full-on cover mode (recovery unlikely)
         If FleedYards > 400 And lbl_animal_hit.Text = "Yes" Then
             Dim rantest As Integer = Randbase.Next(0, 2)
-            shock = rantest
+            fleespeed = rantest
             lbl_comment.Text = "Your animal will not likely be recovered..."
         End If
 
@@ -570,18 +569,18 @@ Public Class Result
         Dim oxy As Single = CSng(Replace(lbl_oxygen.Text, "%", ""))
 
         'Add some base noise for realism in body functions
-        Dim shock_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
-        Dim bashock_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
+        Dim bp_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
+        Dim oxy_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
 
         'The animal is harvested, no more noise
         If lbl_state.Text.StartsWith("Harvested") Then
-            shock_noise = 0
-            bashock_noise = 0
+            bp_noise = 0
+            oxy_noise = 0
         End If
 
         'New status
-        newbp = bp - (horror / 5) + shock_noise
-        newoxy = oxy - (salv / 5) + bashock_noise
+        newbp = bp - (bploss / 5) + bp_noise
+        newoxy = oxy - (oxyloss / 5) + oxy_noise
 
         'Check overall boundaries on readings
         If newbp < 0 Then newbp = 0
@@ -591,16 +590,16 @@ Public Class Result
 
         'Careful in match...for huge hits, it's hard to balance
         'This Is a catch-all
-        Dim tester As Single = newbp / newoxy
+        Dim ratio As Single = newbp / newoxy
 
         'If newoxy or newbp is totally lagging, then let unhit drag hit
-        If tester < 0.6 Then
+        If ratio < 0.6 Then
             newoxy = newbp * 1.4
         End If
 
         'And vice-versa induces drag
-        tester = newoxy / newbp
-        If tester < 0.6 Then
+        ratio = newoxy / newbp
+        If ratio < 0.6 Then
             newbp = newoxy * 1.4
         End If
 
@@ -634,15 +633,15 @@ Public Class Result
         End Select
 
         ' The verdict and the shot music run only on the first tick after Show_Results clears
-        ' ResultsGiven. horror and salv are compared here after the 30 cap and the toughness
+        ' ResultsGiven. bploss and oxyloss are compared here after the 30 cap and the toughness
         ' scaling, so the thresholds apply to the scaled values.
         If ResultsGiven = False And lbl_animal_hit.Text <> "No" Then
             lbl_comment.Text = "Decent Shot"
-            If salv > 8 Or horror > 8 Then lbl_comment.Text = "Decent Shot"
-            If salv > 9 Or horror > 9 Then lbl_comment.Text = "Good Shot"
-            If salv > 10 Or horror > 10 Then lbl_comment.Text = "Great Shot!"
-            If salv > 15 Or horror > 15 Then lbl_comment.Text = "Amazing Shot!!!!"
-            If salv < 4 And horror < 4 Then lbl_comment.Text = "Bad shot!  No vitals hit..."
+            If oxyloss > 8 Or bploss > 8 Then lbl_comment.Text = "Decent Shot"
+            If oxyloss > 9 Or bploss > 9 Then lbl_comment.Text = "Good Shot"
+            If oxyloss > 10 Or bploss > 10 Then lbl_comment.Text = "Great Shot!"
+            If oxyloss > 15 Or bploss > 15 Then lbl_comment.Text = "Amazing Shot!!!!"
+            If oxyloss < 4 And bploss < 4 Then lbl_comment.Text = "Bad shot!  No vitals hit..."
             ResultsGiven = True
 
             'Play shot music if chosen on the main menu
@@ -656,46 +655,46 @@ Public Class Result
 
         'Low vitals slow the animal down
         If newbp < 50 Or newoxy < 50 Then
-            shock = shock / 2
+            fleespeed = fleespeed / 2
         End If
         If newbp < 30 Or newoxy < 30 Then
-            bpminuspo2 = bpminuspo2 * 2
-            shock = shock / 3
+            shock = shock * 2
+            fleespeed = fleespeed / 3
         End If
         If newbp < 20 Or newoxy < 20 Then
-            bpminuspo2 = bpminuspo2 * 3
-            shock = shock / 4
+            shock = shock * 3
+            fleespeed = fleespeed / 4
         End If
         If newbp < 10 Or newoxy < 10 Then
-            bpminuspo2 = bpminuspo2 * 4
-            shock = shock / 5
+            shock = shock * 4
+            fleespeed = fleespeed / 5
         End If
 
         'More noise
-        Dim horror_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
-        Dim salv_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
+        Dim flee_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
+        Dim shock_noise As Single = Randbase.Next(0, 5) / 2 - 0.5
 
         'Don't add noise where zeros belong
-        If shock <> 0 Then
-            shock = shock + horror_noise
+        If fleespeed <> 0 Then
+            fleespeed = fleespeed + flee_noise
         End If
-        If bpminuspo2 <> 0 Then
-            bpminuspo2 = bpminuspo2 + salv_noise
+        If shock <> 0 Then
+            shock = shock + shock_noise
         End If
 
+        If fleespeed < 0 Then fleespeed = 0
+        If fleespeed > 20 Then fleespeed = 20
         If shock < 0 Then shock = 0
-        If shock > 20 Then shock = 20
-        If bpminuspo2 < 0 Then bpminuspo2 = 0
-        If bpminuspo2 > 100 Then bpminuspo2 = 100
+        If shock > 100 Then shock = 100
 
         'Determine Animal Change
-        newbpchange = FleedYards + (shock / FleeMult)
+        newfleedyards = FleedYards + (fleespeed / FleeMult)
 
         'Format
-        lbl_shock.Text = bpminuspo2.ToString("0.00") & "%"
+        lbl_shock.Text = shock.ToString("0.00") & "%"
 
         'Color Code
-        Select Case bpminuspo2
+        Select Case shock
             Case Is < 20
                 lbl_shock.ForeColor = Color.LightGreen
             Case 20 To 50
@@ -705,7 +704,7 @@ Public Class Result
         End Select
 
         'Lastly, update flee state
-        lbl_state.Text = "Flee (" & newbpchange.ToString("0.0") & " yds)"
+        lbl_state.Text = "Flee (" & newfleedyards.ToString("0.0") & " yds)"
         lbl_state.ForeColor = Color.Yellow
 
         'Alternatively, certain fatal events will impact the flee state 
@@ -755,7 +754,7 @@ Public Class Result
         'unless animal is not alive
         If lbl_state.Text.StartsWith("Down") = False Then
             If lbl_state.Text.StartsWith("Harvested") = False Then
-                FleedYards = newbpchange
+                FleedYards = newfleedyards
             End If
         End If
 
