@@ -90,21 +90,21 @@ Public Class MainMenu
     End Sub
 
     Private Sub saveoptions()
-        Dim portap As String
-        portap = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        Dim mfolder As String
+        Dim appdata As String
+        appdata = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        Dim optionsfile As String
         Dim options As Integer
-        mfolder = portap & "\DraroFen\ShotSim\options.cfg"
-        If Dir(portap & "\DraroFen", FileAttribute.Directory) = "" Then
-            MkDir(portap & "\DraroFen")
+        optionsfile = appdata & "\DraroFen\ShotSim\options.cfg"
+        If Dir(appdata & "\DraroFen", FileAttribute.Directory) = "" Then
+            MkDir(appdata & "\DraroFen")
         End If
-        If Dir(portap & "\DraroFen\ShotSim", FileAttribute.Directory) = "" Then
-            MkDir(portap & "\DraroFen\ShotSim")
+        If Dir(appdata & "\DraroFen\ShotSim", FileAttribute.Directory) = "" Then
+            MkDir(appdata & "\DraroFen\ShotSim")
         End If
         options = FreeFile()
         ' Output mode rewrites the whole file, using the "Name = Value" lines that loadoptions
         ' reads.
-        FileOpen(options, mfolder, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
+        FileOpen(options, optionsfile, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
         If chk_drift.Checked = True Then
             PrintLine(options, "SightDrift = True")
         Else
@@ -134,14 +134,14 @@ Public Class MainMenu
     End Sub
 
     Private Sub loadoptions()
-        Dim portap As String
-        portap = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        Dim mfolder As String
-        mfolder = portap & "\DraroFen\ShotSim\options.cfg"
-        If Dir(mfolder, FileAttribute.Normal) <> "" Then
+        Dim appdata As String
+        appdata = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        Dim optionsfile As String
+        optionsfile = appdata & "\DraroFen\ShotSim\options.cfg"
+        If Dir(optionsfile, FileAttribute.Normal) <> "" Then
             Dim temp As String = Nothing
             Dim options As Integer = FreeFile()
-            FileOpen(options, mfolder, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+            FileOpen(options, optionsfile, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
             Do Until EOF(options)
                 temp = LineInput(options)
                 If Not temp Is Nothing Then

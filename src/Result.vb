@@ -79,117 +79,117 @@ Public Class Result
         Dim shot_height As Integer = bmp_shot_orig.Height * rangemult * (mScene.s_sceneimage.Height / PictureBox1.Height)
         bmp_shot_orig.Dispose()
 
-        'These things are based on the screen size, and relative to their respective layers
+        'Pixel coordinates in the scene layers, around the shot
         Dim i As Integer
         Dim j As Integer
-        Dim screen_width As Integer
-        Dim screen_height As Integer
+        Dim pixel_x As Integer
+        Dim pixel_y As Integer
 
         'Determine what you just hit
         For i = -shot_height / 8 To shot_height / 8
             For j = -shot_width / 8 To shot_width / 8
-                screen_width = ShotPosition.X + j
-                screen_height = ShotPosition.Y + i
+                pixel_x = ShotPosition.X + j
+                pixel_y = ShotPosition.Y + i
 
                 'Clip for safety
-                If screen_width > 647 Then screen_width = 647
-                If screen_height > 470 Then screen_height = 470
-                If screen_width < 0 Then screen_width = 0
-                If screen_height < 0 Then screen_height = 0
+                If pixel_x > 647 Then pixel_x = 647
+                If pixel_y > 470 Then pixel_y = 470
+                If pixel_x < 0 Then pixel_x = 0
+                If pixel_y < 0 Then pixel_y = 0
 
 
                 'Animal
-                If mScene.s_base.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_base.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_animal_hit.Text = "Yes"
                     lbl_animal_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Heart
-                If mScene.s_heart.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_heart.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_Heart_hit.Text = "Yes"
                     lbl_Heart_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Arteries
-                If mScene.s_arteries.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_arteries.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_Vessels_hit.Text = "Yes"
                     lbl_Vessels_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Lungs - Near
-                If mScene.s_near_lung.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_near_lung.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_nearlung_hit.Text = "Yes"
                     lbl_nearlung_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Lungs - Far
-                If mScene.s_far_lung.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_far_lung.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_far_lung_hit.Text = "Yes"
                     lbl_far_lung_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Diaphragm
-                If mScene.s_diaphragm.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_diaphragm.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_diaphragm_hit.Text = "Yes"
                     lbl_diaphragm_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Liver
-                If mScene.s_liver.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_liver.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_liver_hit.Text = "Yes"
                     lbl_liver_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Paunch
-                If mScene.s_paunch.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_paunch.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_paunch_hit.Text = "Yes"
                     lbl_paunch_hit.ForeColor = Color.Tomato
                 End If
 
                 'Spine
-                If mScene.s_spine.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_spine.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_spine_hit.Text = "Yes"
                     lbl_spine_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Brain
-                If mScene.s_brain.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_brain.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_brain_hit.Text = "Yes"
                     lbl_brain_hit.ForeColor = Color.LightGreen
                 End If
 
                 'Near Shoulder
-                If mScene.s_near_shoulder.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_near_shoulder.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_near_shoulder_hit.Text = "Yes"
                     lbl_near_shoulder_hit.ForeColor = Color.Tomato
                 End If
 
                 'Far Shoulder
-                If mScene.s_far_shoulder.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_far_shoulder.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_far_shoulder_hit.Text = "Yes"
                     lbl_far_shoulder_hit.ForeColor = Color.Yellow
                 End If
 
                 'Near Bones
-                If mScene.s_near_bones.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_near_bones.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_near_bones_hit.Text = "Yes"
                     lbl_near_bones_hit.ForeColor = Color.Tomato
                 End If
 
                 'Far bones
-                If mScene.s_far_bones.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_far_bones.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_far_bones_hit.Text = "Yes"
                     lbl_far_bones_hit.ForeColor = Color.Yellow
                 End If
 
                 'Head bones
-                If mScene.s_head_bones.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_head_bones.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_near_bones_hit.Text = "Yes"
                     lbl_near_bones_hit.ForeColor = Color.Tomato
                 End If
 
                 'Vertebrae
-                If mScene.s_vertebrae.GetPixel(screen_width, screen_height).A > 0 Then
+                If mScene.s_vertebrae.GetPixel(pixel_x, pixel_y).A > 0 Then
                     lbl_far_bones_hit.Text = "Yes"
                     lbl_far_bones_hit.ForeColor = Color.Yellow
                 End If
@@ -345,14 +345,14 @@ Public Class Result
         Dim shot_height As Integer = bmp_shot.Height * rangemult
 
         'Scale the shot position to the picture box
-        Dim min As Point
+        Dim shot_center As Point
         ' ShotPosition is in scene image pixels and is scaled here to the picture box.
-        min.X = ShotPosition.X * (PictureBox1.Width / mScene.s_base.Width)
-        min.Y = ShotPosition.Y * (PictureBox1.Height / mScene.s_base.Height)
+        shot_center.X = ShotPosition.X * (PictureBox1.Width / mScene.s_base.Width)
+        shot_center.Y = ShotPosition.Y * (PictureBox1.Height / mScene.s_base.Height)
 
         'Find our top left corner of the shot, centered on the shot position
-        Dim shot_left As Integer = min.X - shot_width / 2
-        Dim shot_top As Integer = min.Y - shot_height / 2
+        Dim shot_left As Integer = shot_center.X - shot_width / 2
+        Dim shot_top As Integer = shot_center.Y - shot_height / 2
 
         'Draw
         g_flat.DrawImage(bmp_shot, shot_left, shot_top, shot_width, shot_height)
@@ -368,8 +368,8 @@ Public Class Result
 
         ' The source is an 80% window centred on the shot, stretched to the full box. A 485 by 371
         ' box takes 388 by 296 pixels.
-        Dim newtopleft As New Point((min.X - (bmp_zoom.Width * 0.4)), (min.Y - (bmp_zoom.Height * 0.4)))
-        Dim newbottomright As New Point((min.X + (bmp_zoom.Width * 0.4)), (min.Y + (bmp_zoom.Height * 0.4)))
+        Dim newtopleft As New Point((shot_center.X - (bmp_zoom.Width * 0.4)), (shot_center.Y - (bmp_zoom.Height * 0.4)))
+        Dim newbottomright As New Point((shot_center.X + (bmp_zoom.Width * 0.4)), (shot_center.Y + (bmp_zoom.Height * 0.4)))
 
         Dim newrect As New Rectangle(newtopleft.X, newtopleft.Y, (bmp_zoom.Width * 0.8), (bmp_zoom.Height * 0.8))
         Dim oldrect As New Rectangle(0, 0, bmp_zoom.Width, bmp_zoom.Height)

@@ -460,7 +460,7 @@ Public Class Scene
         ' Stops drift so the cursor cannot move during the shot.
         Timer1.Enabled = False
 
-        Dim newpos As Point = New Point(pos)
+        Dim newpos As Point = pos
         If MainMenu.chk_bowsight.Checked = True Then     ' add bowsight yardage offsets
             Dim xoffset As Integer = -14
 
